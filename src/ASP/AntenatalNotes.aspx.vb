@@ -6,6 +6,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Partial Public Class emr_antenatalnotes_aspx
     Inherits EMR_AntenatalNotes
+    Implements System.Web.SessionState.IRequiresSessionState
 
     ''' <summary>
     ''' Page class for ~/EMR/AntenatalNotes.aspx. It builds the page's controls and stores each one
