@@ -65,13 +65,13 @@ dotnet build "$site/App.vbproj" -nologo -v q
 case "${1:-}" in
   test)
     state=$(mktemp -d)
-    trap 'stop_servers "$state"' EXIT
+    trap 'stop_servers "$state"' EXIT; trap exit INT TERM
     start_servers "$state"
     SITE_URL="http://127.0.0.1:$web_port" DB_PORT=$db_port dotnet test "$root/tests" -nologo
     ;;
   start)
     state=$root/.run
-    trap 'stop_servers "$state"' EXIT
+    trap 'stop_servers "$state"' EXIT; trap exit INT TERM
     start_servers "$state"
     echo "Open http://127.0.0.1:$web_port/EMR/AntenatalNotes.aspx?VisitNo=1&pt_no=P001&DoCode=D01&VisitDate=$(date +%d/%m/%Y)"
     echo "(Ctrl-C stops the servers)"
