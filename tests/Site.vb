@@ -78,9 +78,9 @@ Public Class Page
         Return Tag(id).Contains("disabled=""disabled""")
     End Function
 
-    ''' <summary>The calls that the page's script makes when it has loaded, such as ShowError('Info','...').</summary>
+    ''' <summary>The calls with quoted arguments that the code-behind adds to the page, such as ShowError('Info','...').</summary>
     Public Function Calls(ByVal name As String) As String()
-        Return Regex.Matches(Html, name & "\([^)]*\)").Select(Function(m) m.Value).ToArray()
+        Return Regex.Matches(Html, name & "\('[^)]*\)").Select(Function(m) m.Value).ToArray()
     End Function
 
     ''' <summary>What the form posts: enabled fields, ticked boxes and chosen options.</summary>
