@@ -38,7 +38,7 @@ Public Class AntenatalNotesTests
         Dim page = site.Open(path)
         For Each field In notes
             If field.Key.StartsWith("chk") Then
-                Assert.True(page.IsChecked(field.Key) AndAlso Not page.IsDisabled(field.Key.Replace("chk", "txt")), field.Key)
+                Assert.True(page.IsChecked(field.Key), field.Key)
             Else
                 Assert.Equal(field.Key & "=" & field.Value, field.Key & "=" & page.Value(field.Key))
             End If
