@@ -134,7 +134,8 @@ Namespace Cylaza.Sysatro.CAS.Domain
                 {"DT_EARLYDISCHARGE", YN(n.IsEarlyDischarge)}, {"DT_EARLYDISCHARGEREM", n.EarlyDischarge},
                 {"DT_CIRCUM", YN(n.IsCircumcision)}, {"DT_CIRCUMREM", n.Circumcision},
                 {"DT_ROOM", YN(n.IsRoomIn)}, {"DT_ROOMREM", n.RoomIn},
-                {"ANC_DTOTHER", YN(n.IsDisccusionOthers)}, {"ANC_DTOTHERSREM", n.DisccusionOthers}            }
+                {"ANC_DTOTHER", YN(n.IsDisccusionOthers)}, {"ANC_DTOTHERSREM", n.DisccusionOthers}
+            }
         End Function
     End Class
 End Namespace
