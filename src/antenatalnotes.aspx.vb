@@ -365,6 +365,7 @@ Partial Class EMR_AntenatalNotes
 
         Catch ex As Exception
             objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Failed to load the notes.');")
         End Try
     End Sub
     Public Sub LoadHistoryAndDiscussionDetails(_dtNotes As DataTable)
@@ -1376,6 +1377,7 @@ Partial Class EMR_AntenatalNotes
             Exit Sub
         Catch ex As Exception
             objFunc.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Web.HttpContext.Current.Request.RawUrl, ex, "", "")
+            RunScript("ShowError('Error','Failed to save!.');")
         End Try
     End Sub
 

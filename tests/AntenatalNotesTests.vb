@@ -100,7 +100,10 @@ Public Class AntenatalNotesTests
     <Fact>
     Public Sub SaveStoresValidNotesAndReloadsTheForm()
         Dim site As New Site, path = Site.Query(Site.NewPatient(), 1, "15/12/2026")
-        Dim answer = site.Save(site.SignIn(path), New Dictionary(Of String, String)(Dates) From {{"txtGravida", "G1"}})
+        Dim refused = site.Save(site.SignIn(path), New Dictionary(Of String, String)(Dates) From {{"txtGravida", "G1"}, {"txtlivebirth", "two"}})
+        Assert.Equal({"ShowError('Error','Failed to save!.')"}, refused.Calls("ShowError"))
+        Assert.Equal("", site.Open(path).Value("txtGravida"))
+        Dim answer = site.Save(refused, New Dictionary(Of String, String) From {{"txtlivebirth", "2"}})
         Assert.Equal({Saved}, answer.Calls("ShowError"))
         Assert.Equal("C", answer.Value("selCoursestatus"))
         Assert.Equal(answer.Value("hidOPNKey"), answer.Value("hidStartOpnKey"))
