@@ -3,16 +3,16 @@ Imports System.Web.UI.HtmlControls
 Imports System.Web.UI.WebControls
 
 Namespace ASP
+''' <summary>
+''' Page class for ~/EMR/AntenatalNotes.aspx. It builds the page's controls and stores each one
+''' in its protected field. The shared fields below are common to every instance of the page, so
+''' all requests share them.
+''' </summary>
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Partial Public Class emr_antenatalnotes_aspx
     Inherits EMR_AntenatalNotes
     Implements System.Web.SessionState.IRequiresSessionState
 
-    ''' <summary>
-    ''' Page class for ~/EMR/AntenatalNotes.aspx. It builds the page's controls and stores each one
-    ''' in its protected field. The shared fields below are common to every instance of the page, so
-    ''' all requests share them.
-    ''' </summary>
     Private Shared __initialized As Boolean
 
     Private Shared __stringResource As Object
@@ -20,7 +20,8 @@ Partial Public Class emr_antenatalnotes_aspx
     Private Shared __fileDependencies As Object
 
     ''' <summary>
-    ''' The debugger steps over methods marked this way.
+    ''' Sets the page's path and, for the first instance only, loads the shared fields. The debugger
+    ''' steps over it, as over every method marked DebuggerNonUserCode.
     ''' </summary>
     <System.Diagnostics.DebuggerNonUserCode()>
     Public Sub New()
