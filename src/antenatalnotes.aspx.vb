@@ -1249,11 +1249,11 @@ Partial Class EMR_AntenatalNotes
     Protected Sub btSave_Click(sender As Object, e As EventArgs) Handles btSave.Click
         Dim objAntenatal As New Cylaza.Sysatro.CAS.Core.AntenatalDTO
         Dim objAntenatalBLL As New Cylaza.Sysatro.CAS.Domain.AntenatalBLL
-        Dim objFuncres As Boolean, varDoubt As String
+        Dim saved As Boolean, message As String
         Dim ObjOpConsult As New Cylaza.Sysatro.CAS.Core.OpConsultDto
         Dim objFunc As New GenFunction
         Dim objOpConsultBLL As New Cylaza.Sysatro.CAS.Domain.OpConsultBLL
-        Dim dateTime As DateTime
+        Dim visitDate As DateTime
 
         Try
 
@@ -1290,17 +1290,16 @@ Partial Class EMR_AntenatalNotes
             End If
             ObjOpConsult = objOpConsultBLL.GetOpConsultation(Request("VisitNo"), Request("pt_no"), Request("DoCode"), "N")
 
-            varDoubt = Request("VisitDate")
-            objFunc.ConvertToDate(varDoubt, dateTime, "dd/MM/yyyy")
+            objFunc.ConvertToDate(Request("VisitDate"), visitDate, "dd/MM/yyyy")
 
             If selCoursestatus.Value = "N" Then
 
 
                 If Not hidStartOpnKey.Value = "0" Then
-                    If dateTime < objAntenatal.EDD Then
+                    If visitDate < objAntenatal.EDD Then
                         If hidSaveflag.Value <> "T" Then
-                            varDoubt = " Antenatal course has not been covered estimated due date. Do you want to create new course?"
-                            RunScript("$('#divconfirmation').text('" & varDoubt & "');")
+                            message = " Antenatal course has not been covered estimated due date. Do you want to create new course?"
+                            RunScript("$('#divconfirmation').text('" & message & "');")
                             RunScript("ShowDialog('NEW');")
                             RunScript("Initialisedatepick();")
                             RunScript("setDatePicker();")
@@ -1311,10 +1310,10 @@ Partial Class EMR_AntenatalNotes
                 End If
             ElseIf selCoursestatus.Value = "C" Then
 
-                If dateTime > objAntenatal.EDD Then
+                If visitDate > objAntenatal.EDD Then
                     If hidSaveflag.Value <> "T" Then
-                        varDoubt = " Antenatal course has been covered estimated due date. Do you want to create this course as continous?"
-                        RunScript("$('#divconfirmation').text('" & varDoubt & "');")
+                        message = " Antenatal course has been covered estimated due date. Do you want to create this course as continous?"
+                        RunScript("$('#divconfirmation').text('" & message & "');")
                         RunScript("ShowDialog('CONTINUE');")
                         RunScript("Initialisedatepick();")
                         RunScript("setDatePicker();")
@@ -1331,7 +1330,7 @@ Partial Class EMR_AntenatalNotes
             ObjOpConsult.VisitSlNo = Request("VisitNo")
             ObjOpConsult.PatientNo = Request("pt_no")
             ObjOpConsult.UserCode = Session("UserCode")
-            ObjOpConsult.VisitDate = dateTime
+            ObjOpConsult.VisitDate = visitDate
             objAntenatal.Gravida = txtGravida.Value.Replace("'", " ")
             objAntenatal.Para = txtPara.Value.Replace("'", "")
             If Not txtlivebirth.Value = "" Then
@@ -1359,13 +1358,13 @@ Partial Class EMR_AntenatalNotes
             End If
 
             If selCoursestatus.Value = "C" Then
-                objAntenatal.StartOpnKey = hidStartOpnKey.Value.ToString().Trim()
+                objAntenatal.StartOpnKey = hidStartOpnKey.Value.Trim()
             Else
                 objAntenatal.StartOpnKey = 0
             End If
 
-            objFuncres = objAntenatalBLL.SaveAntenatalNotes(ObjOpConsult, objAntenatal)
-            If objFuncres = True Then
+            saved = objAntenatalBLL.SaveAntenatalNotes(ObjOpConsult, objAntenatal)
+            If saved Then
                 RunScript("ShowError('Info','Data Saved Successfully');")
                 LoadAntenatalNotes()
             Else
