@@ -24,7 +24,6 @@ Partial Class EMR_AntenatalNotes
         Dim objBLL As New Cylaza.Sysatro.CAS.Domain.AntenatalBLL
         Dim OpDto As New Cylaza.Sysatro.CAS.Core.OpConsultDto
         Dim opCBLL As New Cylaza.Sysatro.CAS.Domain.OpConsultBLL
-        Dim objDiaBLL As New Cylaza.Sysatro.CAS.Domain.DiagnosisBLL
         Dim objGen As New GenFunction
         Dim dttable As New DataTable
         Dim dttables As New DataTable
