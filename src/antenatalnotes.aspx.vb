@@ -26,7 +26,6 @@ Partial Class EMR_AntenatalNotes
         Dim opCBLL As New Cylaza.Sysatro.CAS.Domain.OpConsultBLL
         Dim objGen As New GenFunction
         Dim dttable As New DataTable
-        Dim dttables As New DataTable
         Try
 
             OpDto = opCBLL.GetOpConsultation(Request("VisitNo"), Request("pt_no"), Request("DoCode"), "N")
@@ -329,13 +328,13 @@ Partial Class EMR_AntenatalNotes
 
                 Else
                     'No notes for this visit: get the patient's current pregnancy from other visits.
-                    dttables = objBLL.LoadAntenatalNotes(0, Request("PT_NO").ToString(), "", Nothing, Nothing)
+                    dttable = objBLL.LoadAntenatalNotes(0, Request("PT_NO").ToString(), "", Nothing, Nothing)
 
-                    If (Not dttables Is Nothing) AndAlso (dttables.Rows.Count > 0) Then
+                    If (Not dttable Is Nothing) AndAlso (dttable.Rows.Count > 0) Then
 
-                        LoadHistoryAndDiscussionDetails(dttables)
-                        Dim rows As DataRow = dttables.Rows(0)
-                        hidStartOpnKey.Value = IIf(IsDBNull(rows("ANN_STARTOPNKEY")), 0, rows("ANN_STARTOPNKEY"))
+                        LoadHistoryAndDiscussionDetails(dttable)
+                        Dim row As DataRow = dttable.Rows(0)
+                        hidStartOpnKey.Value = IIf(IsDBNull(row("ANN_STARTOPNKEY")), 0, row("ANN_STARTOPNKEY"))
                         selCoursestatus.Value = "C"
                     Else
                         hidStartOpnKey.Value = 0
@@ -349,8 +348,8 @@ Partial Class EMR_AntenatalNotes
                 If (Not dttable Is Nothing) AndAlso (dttable.Rows.Count > 0) Then
 
                     LoadHistoryAndDiscussionDetails(dttable)
-                    Dim rows As DataRow = dttable.Rows(0)
-                    hidStartOpnKey.Value = IIf(IsDBNull(rows("ANN_STARTOPNKEY")), 0, rows("ANN_STARTOPNKEY"))
+                    Dim row As DataRow = dttable.Rows(0)
+                    hidStartOpnKey.Value = IIf(IsDBNull(row("ANN_STARTOPNKEY")), 0, row("ANN_STARTOPNKEY"))
                     selCoursestatus.Value = "C"
                 Else
                     hidStartOpnKey.Value = 0
