@@ -815,7 +815,7 @@ Partial Class EMR_AntenatalNotes
         Dim objGen As New GenFunction
         If Not txtmenarcheyear.Value = "" Then objAntenatal.Menarcheyear = txtmenarcheyear.Value.Trim()
         If Not txtprevCycles.Value = "" Then objAntenatal.PrevCycles = txtprevCycles.Value.Trim().Replace("'", " ")
-        If Not txtMaritalYear.Value = "" Then objAntenatal.MaritalYear = (txtMaritalYear.Value.Trim())
+        If Not txtMaritalYear.Value = "" Then objAntenatal.MaritalYear = txtMaritalYear.Value.Trim()
         If Not txtLMP.Value = "" Then objGen.ConvertToDate(txtLMP.Value, objAntenatal.LMP, "dd/MM/yyyy")
         If Not txtEstimated.Value = "" Then objGen.ConvertToDate(txtEstimated.Value, objAntenatal.EDD, "dd/MM/yyyy")
 
@@ -998,8 +998,6 @@ Partial Class EMR_AntenatalNotes
         If Not txtPresentations.Value = "" Then objAntenatal.USPresentations = txtPresentations.Value.Trim().Replace("'", " ")
         If Not txtMaturity.Value = "" Then objAntenatal.USmaturity = txtMaturity.Value.Trim().Replace("'", " ")
         If Not txtPlacenta.Value = "" Then objAntenatal.USPlacenta = txtPlacenta.Value.Trim().Replace("'", " ")
-        If Not txtBPD.Value = "" Then objAntenatal.USBPD = txtBPD.Value.Trim().Replace("'", " ")
-
         If Not txtBPD.Value = "" Then objAntenatal.USBPD = txtBPD.Value.Trim().Replace("'", " ")
         If Not txtFL.Value = "" Then objAntenatal.USFL = txtFL.Value.Trim().Replace("'", " ")
         If Not txtAC.Value = "" Then objAntenatal.USAC = txtAC.Value.Trim().Replace("'", " ")
