@@ -992,7 +992,7 @@ Partial Class EMR_AntenatalNotes
 
         If Not txtDate.Value = "" Then objGen.ConvertToDate(txtDate.Value, objAntenatal.UltraSounddate, "dd/MM/yyyy")
         If Not txtWeeks.Value = "" Then objAntenatal.USgestAge = CInt(txtWeeks.Value.Trim())
-        If Not ddlweeks.SelectedValue = "" Then objAntenatal.USAgedurationDays = ddlweeks.SelectedValue
+        If Not ddlweeks.SelectedValue = "" Then objAntenatal.USAgeDurationUnit = ddlweeks.SelectedValue
         If Not txtDays.Value = "" Then objAntenatal.USGestAgedays = CInt(txtDays.Value.Trim())
         If Not txtAmnoticFluid.Value = "" Then objAntenatal.USAmnofluid = txtAmnoticFluid.Value.Trim().Replace("'", " ")
         If Not txtPresentations.Value = "" Then objAntenatal.USPresentations = txtPresentations.Value.Trim().Replace("'", " ")

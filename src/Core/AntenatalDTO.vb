@@ -112,7 +112,7 @@ Namespace Cylaza.Sysatro.CAS.Core
         Public Property Travel As String
         Public Property USAC As String
         Public Property USAFI As String
-        Public Property USAgedurationDays As String
+        Public Property USAgeDurationUnit As String
         Public Property USAmnofluid As String
         Public Property USBPD As String
         Public Property USCRL As String

@@ -101,7 +101,7 @@ Namespace Cylaza.Sysatro.CAS.Domain
                 {"PE_CERVIX", YN(n.IsCervix)}, {"PE_CERVIX_REM", n.Cervix},
                 {"PE_ADNEXA", YN(n.IsAdnexa)}, {"PE_ADNEXA_REM", n.Adnexa},
                 {"US_DATE", DateOrNull(n.UltraSounddate)}, {"US_GESTAGE", n.USgestAge},
-                {"US_AGEDURATION", n.USAgedurationDays}, {"US_GESTAGEDAYS", n.USGestAgedays},
+                {"US_AGEDURATION", n.USAgeDurationUnit}, {"US_GESTAGEDAYS", n.USGestAgedays},
                 {"US_AMNOFLUID", n.USAmnofluid}, {"US_PRESENTATION", n.USPresentations},
                 {"ANC_MATURITY", n.USmaturity}, {"US_PLASANTA", n.USPlacenta}, {"US_BPD", n.USBPD},
                 {"US_FL", n.USFL}, {"US_AC", n.USAC}, {"US_EFW", n.USEFW}, {"US_CRL", n.USCRL}, {"US_PL", n.USPL},
