@@ -548,8 +548,8 @@ Partial Public Class emr_antenatalnotes_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
         ctrl.ID = "txtheavybirthweight"
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 80%;")
-        ' numDotOnly also allows a decimal point. With MaxLength 7, the longest entry has the
-        ' shape 1234.56, which is seven characters.
+        ' numDotOnly also allows one decimal point. MaxLength 7 leaves room for a weight such as
+        ' 1234.56.
         CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return numDotOnly(event)")
         ctrl.MaxLength = 7
         result = ctrl
